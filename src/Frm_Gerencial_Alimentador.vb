@@ -1,0 +1,9 @@
+''' <summary>
+''' Controls and layout are built in the designer partial of this class.
+''' </summary>
+Public Class Frm_Gerencial_Alimentador
+
+    Private Sub Frm_Gerencial_Alimentador_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class
