@@ -246,12 +246,50 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Ponto_Notavel()
 
+        Mod_Datagridview.Initialize_DataGridView(Dwg_Ponto_Notavel,
+                                                 New String() _
+                                                 {"ds_proprietario",
+                                                  "ds_tipo_ponto_notavel",
+                                                  "ds_regiao",
+                                                  "id_dynamic",
+                                                  "qt_total"},
+                                                 New String() {"Posse",
+                                                               "Tipo",
+                                                               "Perím.",
+                                                               "Dynamic",
+                                                               "Total (Qtd)"},
+                                                 New String() {"E",
+                                                               "E",
+                                                               "E",
+                                                               "C",
+                                                               "D"},
+                                                 istr_Feed)
+
     End Sub
 
     '''<summary>
     ''' Inicializa a grid de seccionador
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Seccionador()
+
+        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Seccionador,
+                                                 New String() _
+                                                 {"ds_proprietario",
+                                                  "ds_tipo_eq_seccionador",
+                                                  "ds_regiao",
+                                                  "id_dynamic",
+                                                  "qt_total"},
+                                                 New String() {"Posse",
+                                                               "Tipo",
+                                                               "Perím.",
+                                                               "Dynamic",
+                                                               "Total (Qtd)"},
+                                                 New String() {"E",
+                                                               "E",
+                                                               "E",
+                                                               "C",
+                                                               "D"},
+                                                 istr_Feed)
 
     End Sub
 
@@ -260,6 +298,25 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Regulador()
 
+        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Regulador,
+                                                 New String() _
+                                                 {"ds_proprietario",
+                                                  "ds_tipo_eq_regulador",
+                                                  "ds_regiao",
+                                                  "id_dynamic",
+                                                  "qt_total"},
+                                                 New String() {"Posse",
+                                                               "Tipo",
+                                                               "Perím.",
+                                                               "Dynamic",
+                                                               "Total (Qtd)"},
+                                                 New String() {"E",
+                                                               "E",
+                                                               "E",
+                                                               "C",
+                                                               "D"},
+                                                 istr_Feed)
+
     End Sub
 
     '''<summary>
@@ -267,12 +324,50 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Compensador_Reativo()
 
+        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Compensador_Reativo,
+                                                 New String() _
+                                                 {"ds_proprietario",
+                                                  "ds_tipo_eq_compensador_reativo",
+                                                  "ds_regiao",
+                                                  "id_dynamic",
+                                                  "qt_total"},
+                                                 New String() {"Posse",
+                                                               "Tipo",
+                                                               "Perím.",
+                                                               "Dynamic",
+                                                               "Total (Qtd)"},
+                                                 New String() {"E",
+                                                               "E",
+                                                               "E",
+                                                               "C",
+                                                               "D"},
+                                                 istr_Feed)
+
     End Sub
 
     '''<summary>
     ''' Inicializa a grid de ponto de iluminação
     '''</summary>
     Private Sub Initialize_Dwg_Ponto_Iluminacao()
+
+        Mod_Datagridview.Initialize_DataGridView(Dwg_Ponto_Iluminacao,
+                                                 New String() _
+                                                 {"ds_proprietario",
+                                                  "ds_tipo_lampada",
+                                                  "ds_regiao",
+                                                  "id_dynamic",
+                                                  "qt_total"},
+                                                 New String() {"Posse",
+                                                               "Tipo",
+                                                               "Perím.",
+                                                               "Dynamic",
+                                                               "Total (Qtd)"},
+                                                 New String() {"E",
+                                                               "E",
+                                                               "E",
+                                                               "C",
+                                                               "D"},
+                                                 istr_Feed)
 
     End Sub
 
@@ -743,6 +838,23 @@ Public Class Frm_Gerencial_Fisico
                                                                                    Chk_Filtro_Ponto_Iluminacao.Click,
                                                                                    Chk_Filtro_Consumidor.Click
 
+        ' The boxes' states are read by Filters_Default, so the default criteria follow each click.
+        Filters_Default()
+
+    End Sub
+
+    '''<summary>
+    ''' ACTIVATED: TSBTN_Click
+    ''' </summary>
+    ''' <param name="sender">Quem disparou o evento</param>
+    ''' <param name="e">Argumento do Evento</param>
+    ''' <remarks>
+    ''' Acionado: Ao ocorrer o evento (também por Esc e Ctrl + F)
+    ''' </remarks>
+    Private Sub Tsp_Barra_Opcoes_Tsb_Fechar_Click(sender As Object, e As EventArgs) Handles Tsp_Barra_Opcoes_Tsb_Fechar.Click
+
+        Me.Close()
+
     End Sub
 
     '''<summary>
@@ -1003,7 +1115,7 @@ Public Class Frm_Gerencial_Fisico
                     '   o término como referência
                     istr_period_install(tab.TabIndex) = IIf(Bol_Dt_Conexao, "`dt_conexao`", "`dt_instalacao`") & " <= '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
-                                                                                       "23:59:59"), True) &
+                                                                                       " 23:59:59"), True) &
                                                         "' "
 
                 End If
@@ -1047,7 +1159,7 @@ Public Class Frm_Gerencial_Fisico
                     '   o término como referência
                     istr_period_disabled(tab.TabIndex) = IIf(Bol_Dt_Retirado, "`dt_retirado`", "`dt_desligamento`") & " <= '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
-                                                                                       "23:59:59"), True) &
+                                                                                       " 23:59:59"), True) &
                                                         "' "
 
                 End If

@@ -567,21 +567,108 @@ Public Module Mod_Query
 
     Private Sub Process_Managerial_Eq_Reactive_Compensator(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
 
+        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_compensador_reativo", "tipo_eq_compensador_reativo", Criterion)
+
     End Sub
 
     Private Sub Process_Managerial_Eq_Regulator(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
+
+        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_regulador", "tipo_eq_regulador", Criterion)
 
     End Sub
 
     Private Sub Process_Managerial_Eq_Disconnector(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
 
+        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_seccionador", "tipo_eq_seccionador", Criterion)
+
     End Sub
 
     Private Sub Process_Managerial_Lighting_Point(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
 
+        Process_Managerial_Owner_Type(DataGrigView_Owner, "vw_ponto_iluminacao", "tipo_lampada", Criterion)
+
     End Sub
 
     Private Sub Process_Managerial_Notable_Point(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+
+        Process_Managerial_Owner_Type(DataGrigView_Owner, "vw_ponto_notavel", "tipo_ponto_notavel", Criterion)
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Conta os registros da visão por proprietário, tipo, região e alimentador (uma coluna por
+    ''' alimentador), como os demais processos: mesmo proprietário e tipo em outra região inicia nova linha
+    ''' </summary>
+    ''' <param name="View">Visão dos registros</param>
+    ''' <param name="Type_Table">Tabela do tipo, cujas colunas `id_` e `ds_` a visão traz</param>
+    Private Sub Process_Managerial_Owner_Type(ByRef DataGrigView_Owner As DataGridView, ByVal View As String, ByVal Type_Table As String, ByVal Criterion As String)
+
+        Dim pId_Owner As Double = 0
+        Dim pDsc_Owner As String = String.Empty
+        Dim pID_Type As Double = 0
+        Dim pDsc_Type As String = String.Empty
+        Dim pID_Region As Double = 0
+        Dim pDsc_Region As String = String.Empty
+        Dim pId_Feeder As Double = 0
+        Dim pCt_Total As Long = 0
+        Dim pResetContagem As Boolean = True
+        Dim Prior_pId_Owner As Double = 0
+        Dim Prior_pID_Type As Double = 0
+        Dim Prior_pID_Region As Double = 0
+        Dim SQL As String = String.Empty
+        Dim Recordset As New ADODB.Recordset
+
+        Try
+            SQL = "SELECT `id_proprietario`, `ds_proprietario`, `id_" & Type_Table & "` `id_tipo`, `ds_" & Type_Table & "` `ds_tipo`, " &
+                       " IFNULL(`id_regiao`,1) `id_regiao`, IFNULL(`ds_regiao`,'Não informado') `ds_regiao`, IFNULL(`id_alimentador`,1) `id_alimentador`, COUNT(*) `qtde` " & vbNewLine &
+                       "FROM `" & View & "` " & vbNewLine &
+                       IIf(Criterion.Trim.Length > 0, "WHERE " & Criterion, "") & vbNewLine &
+                       "GROUP BY `id_proprietario`, `id_" & Type_Table & "`, `id_regiao`, `id_alimentador` " & vbNewLine &
+                       "ORDER BY `id_proprietario` ASC, `id_" & Type_Table & "` ASC, `id_regiao` ASC, `id_alimentador` ASC"
+
+            If (Falcon_Sup.Clas_MySQL.Query_Consult(SQL, Recordset, True, True)) Then
+                With Recordset
+                    If (.State = 1) Then
+                        Do Until .EOF
+                            pId_Owner = IIf(IsDBNull(.Fields("id_proprietario").Value), 0, .Fields("id_proprietario").Value)
+                            pDsc_Owner = IIf(IsDBNull(.Fields("ds_proprietario").Value), "", .Fields("ds_proprietario").Value)
+                            pID_Type = IIf(IsDBNull(.Fields("id_tipo").Value), 0, .Fields("id_tipo").Value)
+                            pDsc_Type = IIf(IsDBNull(.Fields("ds_tipo").Value), "", .Fields("ds_tipo").Value)
+                            pID_Region = IIf(IsDBNull(.Fields("id_regiao").Value), 0, .Fields("id_regiao").Value)
+                            pDsc_Region = IIf(IsDBNull(.Fields("ds_regiao").Value), "", .Fields("ds_regiao").Value)
+                            pId_Feeder = IIf(IsDBNull(.Fields("id_alimentador").Value), 0, .Fields("id_alimentador").Value)
+                            pCt_Total = IIf(IsDBNull(.Fields("qtde").Value), 0, .Fields("qtde").Value)
+                            'Mesmo proprietário, tipo e região seguem na linha; qualquer mudança inicia outra
+                            pResetContagem = Not ((Prior_pId_Owner = pId_Owner) AndAlso (Prior_pID_Type = pID_Type) AndAlso (Prior_pID_Region = pID_Region))
+                            Prior_pId_Owner = pId_Owner
+                            Prior_pID_Type = pID_Type
+                            Prior_pID_Region = pID_Region
+
+                            Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                                                               New String() {pDsc_Owner, pDsc_Type, pDsc_Region, pId_Feeder, pCt_Total},
+                                                                               New String() {"ds_proprietario", "ds_tipo", "ds_regiao"},
+                                                                               "qt_total",
+                                                                               "#0",
+                                                                               1, pResetContagem)
+
+                            .MoveNext()
+                        Loop
+                        .Close()
+                    End If
+                End With
+            End If
+        Catch Any_Exception As Exception
+            With Falcon_Sup.Clas_MySQL.Adodb_Connection
+                If (.Errors.Count > 0) Then
+                    MessageBox.Show(String.Concat("Erro: ", .Errors.Item(.Errors.Count - 1).Description.ToString), Falcon_Sup.Clas_Main.Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Else
+                    MessageBox.Show(String.Concat("Erro: ", Any_Exception.Message), Falcon_Sup.Clas_Main.Default_MessageBox_System, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
+            End With
+        Finally
+            Recordset = Nothing
+        End Try
 
     End Sub
 

@@ -9,6 +9,47 @@ Module modPrincipal
 
 #Region " Funções/Procedimentos Públicos "
 
+#Region " Main "
+
+    ''' <summary>
+    ''' Início do aplicativo: cultura pt-BR, conexão com o banco de dados de My.Settings e a tela
+    ''' nomeada pelo primeiro argumento (Frm_Gerencial_Fisico quando não há argumento)
+    ''' </summary>
+    ''' <param name="Args">Nome da tela a ser aberta</param>
+    <STAThread()>
+    Public Sub Main(ByVal Args() As String)
+
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-BR")
+        Application.EnableVisualStyles()
+
+        With My.Settings
+            Falcon_Sup.Clas_MySQL.Open_Connection(.Servidor, .Porta, .Banco, .Usuario, .Senha)
+        End With
+
+        Application.Run(New_Screen(If(Args.Length > 0, Args(0), "")))
+
+    End Sub
+
+    ''' <summary>
+    ''' Cria a tela pelo nome da sua classe
+    ''' </summary>
+    Public Function New_Screen(ByVal Name As String) As Form
+
+        Select Case Name.ToLower
+            Case "frm_gerencial_unidade_transformador"
+                Return New frm_Gerencial_Unidade_Transformador
+            Case "frm_gerencial_un_transformador"
+                Return New Frm_Gerencial_Un_Transformador
+            Case "frm_gerencial_alimentador"
+                Return New Frm_Gerencial_Alimentador
+            Case Else
+                Return New Frm_Gerencial_Fisico
+        End Select
+
+    End Function
+
+#End Region
+
 #Region " BarraProgresso "
 
     ''' <summary>
