@@ -19,14 +19,23 @@ Module modPrincipal
     <STAThread()>
     Public Sub Main(ByVal Args() As String)
 
-        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("pt-BR")
         Application.EnableVisualStyles()
+        Initialize()
+        Application.Run(New_Screen(If(Args.Length > 0, Args(0), "")))
+
+    End Sub
+
+    ''' <summary>
+    ''' Cultura pt-BR (as telas montam e leem datas dia/mês/ano) e conexão com o banco de dados de My.Settings
+    ''' </summary>
+    Public Sub Initialize()
+
+        System.Globalization.CultureInfo.DefaultThreadCurrentCulture = New System.Globalization.CultureInfo("pt-BR")
+        System.Threading.Thread.CurrentThread.CurrentCulture = System.Globalization.CultureInfo.DefaultThreadCurrentCulture
 
         With My.Settings
             Falcon_Sup.Clas_MySQL.Open_Connection(.Servidor, .Porta, .Banco, .Usuario, .Senha)
         End With
-
-        Application.Run(New_Screen(If(Args.Length > 0, Args(0), "")))
 
     End Sub
 
