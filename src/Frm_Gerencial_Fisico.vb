@@ -246,24 +246,7 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Ponto_Notavel()
 
-        Mod_Datagridview.Initialize_DataGridView(Dwg_Ponto_Notavel,
-                                                 New String() _
-                                                 {"ds_proprietario",
-                                                  "ds_tipo_ponto_notavel",
-                                                  "ds_regiao",
-                                                  "id_dynamic",
-                                                  "qt_total"},
-                                                 New String() {"Posse",
-                                                               "Tipo",
-                                                               "Perím.",
-                                                               "Dynamic",
-                                                               "Total (Qtd)"},
-                                                 New String() {"E",
-                                                               "E",
-                                                               "E",
-                                                               "C",
-                                                               "D"},
-                                                 istr_Feed)
+        Initialize_Dwg_Owner_Type(Dwg_Ponto_Notavel, "ds_tipo_ponto_notavel")
 
     End Sub
 
@@ -272,24 +255,7 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Seccionador()
 
-        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Seccionador,
-                                                 New String() _
-                                                 {"ds_proprietario",
-                                                  "ds_tipo_eq_seccionador",
-                                                  "ds_regiao",
-                                                  "id_dynamic",
-                                                  "qt_total"},
-                                                 New String() {"Posse",
-                                                               "Tipo",
-                                                               "Perím.",
-                                                               "Dynamic",
-                                                               "Total (Qtd)"},
-                                                 New String() {"E",
-                                                               "E",
-                                                               "E",
-                                                               "C",
-                                                               "D"},
-                                                 istr_Feed)
+        Initialize_Dwg_Owner_Type(Dwg_Eq_Seccionador, "ds_tipo_eq_seccionador")
 
     End Sub
 
@@ -298,24 +264,7 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Regulador()
 
-        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Regulador,
-                                                 New String() _
-                                                 {"ds_proprietario",
-                                                  "ds_tipo_eq_regulador",
-                                                  "ds_regiao",
-                                                  "id_dynamic",
-                                                  "qt_total"},
-                                                 New String() {"Posse",
-                                                               "Tipo",
-                                                               "Perím.",
-                                                               "Dynamic",
-                                                               "Total (Qtd)"},
-                                                 New String() {"E",
-                                                               "E",
-                                                               "E",
-                                                               "C",
-                                                               "D"},
-                                                 istr_Feed)
+        Initialize_Dwg_Owner_Type(Dwg_Eq_Regulador, "ds_tipo_eq_regulador")
 
     End Sub
 
@@ -324,24 +273,7 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Eq_Compensador_Reativo()
 
-        Mod_Datagridview.Initialize_DataGridView(Dwg_Eq_Compensador_Reativo,
-                                                 New String() _
-                                                 {"ds_proprietario",
-                                                  "ds_tipo_eq_compensador_reativo",
-                                                  "ds_regiao",
-                                                  "id_dynamic",
-                                                  "qt_total"},
-                                                 New String() {"Posse",
-                                                               "Tipo",
-                                                               "Perím.",
-                                                               "Dynamic",
-                                                               "Total (Qtd)"},
-                                                 New String() {"E",
-                                                               "E",
-                                                               "E",
-                                                               "C",
-                                                               "D"},
-                                                 istr_Feed)
+        Initialize_Dwg_Owner_Type(Dwg_Eq_Compensador_Reativo, "ds_tipo_eq_compensador_reativo")
 
     End Sub
 
@@ -350,10 +282,19 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Private Sub Initialize_Dwg_Ponto_Iluminacao()
 
-        Mod_Datagridview.Initialize_DataGridView(Dwg_Ponto_Iluminacao,
+        Initialize_Dwg_Owner_Type(Dwg_Ponto_Iluminacao, "ds_tipo_lampada")
+
+    End Sub
+
+    '''<summary>
+    ''' Inicializa uma grid de quantidades por posse, tipo, perímetro e alimentador
+    '''</summary>
+    Private Sub Initialize_Dwg_Owner_Type(ByVal DataGridView_Owner As DataGridView, ByVal Type_Column As String)
+
+        Mod_Datagridview.Initialize_DataGridView(DataGridView_Owner,
                                                  New String() _
                                                  {"ds_proprietario",
-                                                  "ds_tipo_lampada",
+                                                  Type_Column,
                                                   "ds_regiao",
                                                   "id_dynamic",
                                                   "qt_total"},
