@@ -595,7 +595,6 @@ Public Module Mod_Query
 
     End Sub
 
-
     ''' <summary>
     ''' Conta os registros da visão por proprietário, tipo, região e alimentador (uma coluna por
     ''' alimentador), como os demais processos: mesmo proprietário e tipo em outra região inicia nova linha
