@@ -16,21 +16,13 @@ Public Class Connection
     ''' <summary>Seconds a statement may run; 0 waits without limit.</summary>
     Public Property CommandTimeout As Integer = 0
 
-    ''' <summary>0 closed, 1 open, as ADODB's ObjectStateEnum.</summary>
-    Public ReadOnly Property State As Integer
-        Get
-            Return IIf(iCon.State = ConnectionState.Open, 1, 0)
-        End Get
-    End Property
-
     Public Sub Open(ByVal ConnectionString As String)
         If iCon.State = ConnectionState.Open Then iCon.Close()
         iCon.ConnectionString = ConnectionString
-        Run(Function() 0, Sub() iCon.Open())
-    End Sub
-
-    Public Sub Close()
-        iCon.Close()
+        Run(Function()
+                iCon.Open()
+                Return 0
+            End Function)
     End Sub
 
     ''' <summary>Runs a statement and returns the number of rows it touched.</summary>
@@ -43,12 +35,11 @@ Public Class Connection
     End Function
 
     ''' <summary>Runs the work, and on a failure keeps its message in Errors before throwing again.</summary>
-    Friend Function Run(Of T)(ByVal Work As Func(Of T), Optional ByVal Before As Action = Nothing) As T
+    Friend Function Run(Of T)(ByVal Work As Func(Of T)) As T
         Try
-            If Before IsNot Nothing Then Before()
             Return Work()
         Catch Any_Exception As Exception When TypeOf Any_Exception Is MySqlException OrElse TypeOf Any_Exception Is InvalidOperationException
-            Errors.Add(New [Error](If(TypeOf Any_Exception Is MySqlException, CType(Any_Exception, MySqlException).Number, 0), Any_Exception.Message))
+            Errors.Add(New [Error](Any_Exception.Message))
             Throw
         End Try
     End Function
@@ -201,11 +192,9 @@ End Class
 
 Public Class [Error]
 
-    Public ReadOnly Property Number As Integer
     Public ReadOnly Property Description As String
 
-    Friend Sub New(ByVal Number As Integer, ByVal Description As String)
-        Me.Number = Number
+    Friend Sub New(ByVal Description As String)
         Me.Description = Description
     End Sub
 
