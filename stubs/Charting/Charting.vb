@@ -1,6 +1,7 @@
 ' Stand-in for the chart control (System.Windows.Forms.DataVisualization.Charting), whose Mono
 ' version throws NotImplementedException. It keeps what the program sets and paints each series
-' plainly: a line, or bars for the column types, with its X labels and, where asked, its values.
+' plainly: a line, or bars for the column types, with its X labels and, where asked, its values
+' (a FastLine draws none). It paints again when what it draws is changed.
 
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
@@ -88,7 +89,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                         G.DrawLines(Line_Pen, Points)
                     End If
                     For i As Integer = 0 To Points.Length - 1
-                        If Item.IsValueShownAsLabel Then G.DrawString(Format(Item.Points(i).YValues(0), "#,##0.##"), Item.Font, Brushes.Black, Points(i).X, Points(i).Y - 14)
+                        If Item.IsValueShownAsLabel AndAlso Item.ChartType <> SeriesChartType.FastLine Then G.DrawString(Format(Item.Points(i).YValues(0), "#,##0.##"), Item.Font, Brushes.Black, Points(i).X, Points(i).Y - 14)
                         If s = 0 Then G.DrawString(Item.Points(i).AxisLabel, Font, Brushes.Black, Points(i).X - 18, Plot.Bottom + 4)
                     Next
                     If Legends.Count > 0 AndAlso Legends(0).Enabled Then
@@ -106,6 +107,29 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     Public MustInherit Class ChartNamedElement
         Public Property Name As String = ""
         Friend Owner As Chart
+
+        ''' <summary>Paints the chart again, once it holds this element.</summary>
+        Friend Overridable Sub Repaint()
+            If Owner IsNot Nothing Then Owner.Invalidate()
+        End Sub
+
+    End Class
+
+    ''' <summary>Something of a chart that is switched on or off; the switch paints the chart again.</summary>
+    Public MustInherit Class ChartSwitchedElement
+        Inherits ChartNamedElement
+        Private iEnabled As Boolean = True
+
+        Public Property Enabled As Boolean
+            Get
+                Return iEnabled
+            End Get
+            Set(ByVal Value As Boolean)
+                iEnabled = Value
+                Repaint()
+            End Set
+        End Property
+
     End Class
 
     ''' <summary>Elements by position or by name; a change repaints the chart.</summary>
@@ -155,10 +179,10 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Inherits ChartNamedElement
         Public Property BackColor As Color = Color.Transparent
         Public ReadOnly Property Area3DStyle As New ChartArea3DStyle
-        Public ReadOnly Property AxisX As New Axis
-        Public ReadOnly Property AxisY As New Axis
-        Public ReadOnly Property AxisX2 As New Axis
-        Public ReadOnly Property AxisY2 As New Axis
+        Public ReadOnly Property AxisX As New Axis(Me)
+        Public ReadOnly Property AxisY As New Axis(Me)
+        Public ReadOnly Property AxisX2 As New Axis(Me)
+        Public ReadOnly Property AxisY2 As New Axis(Me)
     End Class
 
     Public Class ChartArea3DStyle
@@ -171,15 +195,31 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Property TitleFont As Font = SystemFonts.DefaultFont
         Public Property TitleForeColor As Color = Color.Black
         Public Property LabelAutoFitStyle As LabelAutoFitStyles = LabelAutoFitStyles.None
-        Public ReadOnly Property MajorGrid As New Grid
+        Public ReadOnly Property MajorGrid As Grid
         Public ReadOnly Property LabelStyle As New LabelStyle
+
+        Friend Sub New(ByVal Area As ChartArea)
+            MajorGrid = New Grid(Area)
+        End Sub
+
     End Class
 
     Public Class Grid
-        Public Property Enabled As Boolean = True
+        Inherits ChartSwitchedElement
         Public Property LineColor As Color = Color.Black
         Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
         Public Property Interval As Double = 0
+        Private ReadOnly iArea As ChartArea
+
+        Friend Sub New(ByVal Area As ChartArea)
+            iArea = Area
+        End Sub
+
+        ''' <summary>A grid paints the chart of its area again.</summary>
+        Friend Overrides Sub Repaint()
+            iArea.Repaint()
+        End Sub
+
     End Class
 
     Public Class LabelStyle
@@ -187,8 +227,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Legend
-        Inherits ChartNamedElement
-        Public Property Enabled As Boolean = True
+        Inherits ChartSwitchedElement
         Public Property Font As Font = SystemFonts.DefaultFont
         Public Property TitleFont As Font = SystemFonts.DefaultFont
         Public Property IsTextAutoFit As Boolean = True
@@ -200,10 +239,10 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Property ChartArea As String = ""
         Public Property Legend As String = ""
         Public Property Font As Font = SystemFonts.DefaultFont
-        Public Property ChartType As SeriesChartType = SeriesChartType.Column
         Public Property Color As Color = Color.SteelBlue
-        Public Property IsValueShownAsLabel As Boolean = False
         Public ReadOnly Property Points As New DataPointCollection(Me)
+        Private iChartType As SeriesChartType = SeriesChartType.Column
+        Private iIsValueShownAsLabel As Boolean = False
 
         Public Sub New()
         End Sub
@@ -211,6 +250,27 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public Sub New(ByVal Name As String)
             Me.Name = Name
         End Sub
+
+        Public Property ChartType As SeriesChartType
+            Get
+                Return iChartType
+            End Get
+            Set(ByVal Value As SeriesChartType)
+                iChartType = Value
+                Repaint()
+            End Set
+        End Property
+
+        ''' <summary>Whether the values stand over the points; a FastLine series draws none all the same.</summary>
+        Public Property IsValueShownAsLabel As Boolean
+            Get
+                Return iIsValueShownAsLabel
+            End Get
+            Set(ByVal Value As Boolean)
+                iIsValueShownAsLabel = Value
+                Repaint()
+            End Set
+        End Property
 
     End Class
 
@@ -234,7 +294,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             For Each Pair In X_Values.Cast(Of Object).Zip(Y_Values.Cast(Of Object), Function(X, Y) New DataPoint With {.AxisLabel = CStr(X), .YValues = {CDbl(Y)}})
                 Add(Pair)
             Next
-            If iSeries.Owner IsNot Nothing Then iSeries.Owner.Invalidate()
+            iSeries.Repaint()
         End Sub
 
     End Class
