@@ -382,8 +382,8 @@ Public Class Frm_Gerencial_Fisico
         ' checked at start.
         Filters_Default()
 
-        ' Runs after both pickers are set because it reads their values. It is called only here,
-        ' so later date changes do not rebuild the period strings.
+        ' Runs after both pickers are set because it reads their values. Gerar and Apply_Filter
+        ' call it again, so the dates picked later are the ones applied.
         Set_Period()
 
     End Sub
@@ -539,6 +539,9 @@ Public Class Frm_Gerencial_Fisico
 
         For Each tab As TabPage In Tcl_Dados.TabPages
         Next
+
+        '-> Monta o período de cada aba com as datas escolhidas
+        Set_Period()
 
         '
         '   Segmentos de Média Tensão
@@ -803,6 +806,9 @@ Public Class Frm_Gerencial_Fisico
     '''</summary>
     Public Sub Apply_Filter(ByVal Criterion As String)
 
+        '-> Monta o período de cada aba com as datas escolhidas
+        Set_Period()
+
         ' Rebuilds only the selected tab. The new criterion is appended to that tab's stored
         ' filters and stays there until Limpar is pressed.
         With Tcl_Dados
@@ -1043,7 +1049,7 @@ Public Class Frm_Gerencial_Fisico
                                                                                      True,
                                                                                      False)) &
                                                         "' " &
-                                                        "AND " &
+                                                        "AND '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
                                                                                        " 23:59:59"),
                                                                                  IIf(Str_Data_Type = "datetime",
@@ -1087,7 +1093,7 @@ Public Class Frm_Gerencial_Fisico
                                                                                      True,
                                                                                      False)) &
                                                         "' " &
-                                                        "AND " &
+                                                        "AND '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
                                                                                        " 23:59:59"),
                                                                                  IIf(Str_Data_Type = "datetime",
@@ -1129,13 +1135,23 @@ Public Class Frm_Gerencial_Fisico
             End If
         End If
 
-        ' Joins user and default criteria, adding " AND " only when both are non-blank. For
-        ' example, "a = 5" with default "x = 1 " gives "a = 5 AND x = 1 ", and an empty user part
-        ' returns just the default. The period strings are not part of this result.
+        ' The tab's installation and removal periods: a record counts when either of its dates
+        ' falls in the period.
+        Dim Str_Period As String = istr_period_install(Tab_Index) &
+                                   IIf(istr_period_install(Tab_Index).Trim.Length > 0 AndAlso
+                                       istr_period_disabled(Tab_Index).Trim.Length > 0, "OR ", "") &
+                                   istr_period_disabled(Tab_Index)
+
+        ' Joins user and default criteria and the period, adding " AND " only between non-blank
+        ' parts. For example, "a = 5" with default "x = 1 " gives "a = 5 AND x = 1 ", and an empty
+        ' user part returns just the default; a period then follows as " AND (period) ".
         Return istr_criterions(Tab_Index) &
                IIf(istr_criterions(Tab_Index).Trim.Length > 0 AndAlso
                    istr_criterions_default(Tab_Index).Trim.Length > 0, " AND ", "") &
-                    istr_criterions_default(Tab_Index)
+                    istr_criterions_default(Tab_Index) &
+               IIf((istr_criterions(Tab_Index) & istr_criterions_default(Tab_Index)).Trim.Length > 0 AndAlso
+                   Str_Period.Trim.Length > 0, " AND ", "") &
+               IIf(Str_Period.Trim.Length > 0, "(" & Str_Period & ") ", "")
 
     End Function
 
@@ -1252,7 +1268,7 @@ Public Class Frm_Gerencial_Fisico
             Next Tab_Insert
 
             '-> Exibe o contextMenu
-            .Show()
+            .Show(DataGridView_Owner, DataGridView_Owner.PointToClient(Control.MousePosition))
 
         End With
 

@@ -297,6 +297,7 @@ Public Module Mod_Query
                                 .MoveNext()
                             Loop
                         End If
+                        .Close()
                     End If
                 End With
             End If
@@ -504,7 +505,7 @@ Public Module Mod_Query
                        " IFNULL(`id_regiao`,1) `id_regiao`, IFNULL(`ds_regiao`,'Não informado') `ds_regiao`, IFNULL(`id_alimentador`,1) `id_alimentador`, COUNT(*) `qtde` " & vbNewLine &
                        "FROM `vw_eq_medidor` " & vbNewLine &
                        IIf(Criterion.Trim.Length > 0, "WHERE " & Criterion, "") & vbNewLine &
-                       "GROUP BY `id_proprietario`, `id_tipo_eq_medidor`, `id_tipo_fases_polos`, `id_regiao`, `id_alimentador` " & vbNewLine &
+                       "GROUP BY `id_tipo_eq_medidor`, `id_tipo_fases_polos`, `id_regiao`, `id_alimentador` " & vbNewLine &
                        "ORDER BY `id_tipo_eq_medidor` ASC,`id_tipo_fases_polos` ASC, `id_regiao` ASC, `id_alimentador` ASC"
 
             If (Falcon_Sup.Clas_MySQL.Query_Consult(SQL, Recordset, True, True)) Then

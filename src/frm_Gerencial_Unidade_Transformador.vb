@@ -125,8 +125,8 @@ Public Class frm_Gerencial_Unidade_Transformador
                                 dblVl_Potencia_Nominal = IIf(IsDBNull(.Fields("vl_potencia_nominal").Value), "0", .Fields("vl_potencia_nominal").Value)
 
                                 ' Type ids 2, 3 and 4 pick ImageList1 indexes 0, 1 and 2, the keys
-                                ' TransfMo, TransfBi and TransfTri set in the designer. Any
-                                ' unlisted id falls to index 2.
+                                ' TransfMo, TransfBi and TransfTri set in the designer; id 5 picks
+                                ' index 0. Any unlisted id falls to index 2.
                                 Select Case dblId_Tp_Transformador
                                     Case 2
                                         intImage = 0
@@ -134,7 +134,8 @@ Public Class frm_Gerencial_Unidade_Transformador
                                         intImage = 1
                                     Case 4
                                         intImage = 2
-                                    Case 5 = intImage = 0
+                                    Case 5
+                                        intImage = 0
                                     Case Else
                                         intImage = 2
                                 End Select

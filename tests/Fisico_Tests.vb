@@ -36,6 +36,14 @@ Public Class Fisico_Tests
         Assert.Equal({New String() {"Eletrônico", "1F", "Urbana", "1", "1", "2"},
                       New String() {"Eletrônico", "3F", "Urbana", "1", "", "1"}}, Rows(Screen.Dwg_Eq_Medidor))
 
+        ' With a start date the period counts only what was installed in it: the third
+        ' transformer came in 2021.
+        Screen.Dtp_Dt_Inicio.Checked = True
+        Screen.Dtp_Dt_Inicio.Value = New Date(2020, 1, 1)
+        Screen.Dtp_Dt_Termino.Value = New Date(2020, 12, 31)
+        Screen.Tsp_Barra_Opcoes_Tsb_Gerar.PerformClick()
+        Assert.Equal({New String() {"Concessionária", "Monofásico", "Urbana", "1", "1", "2"}}, Rows(Screen.Dwg_Eq_Transformador_Quantidade))
+
     End Sub
 
     <Fact>
