@@ -243,10 +243,10 @@ Public Class frm_Gerencial_Unidade_Transformador
         Dim intAno_Mes_Referencia As Integer = 0
         Dim dblQtd_Uc As Double = 0
         Dim dblKwh_Total As Double = 0
-        Dim dblQtd_Uc_B As Double = 0
-        Dim dblKwh_Total_B As Double = 0
-        Dim dblQtd_Uc_C As Double = 0
-        Dim dblKwh_Total_C As Double = 0
+        Dim dblKva As Double = 0
+        Dim dblKva_A As Double = 0
+        Dim dblKva_B As Double = 0
+        Dim dblKva_C As Double = 0
         Dim strFases As String = ""
         Dim intLocal_Array(11) As Integer
         Dim dtMes As Date = Nothing
@@ -326,20 +326,19 @@ Public Class frm_Gerencial_Unidade_Transformador
                                 dblKwh_Total = IIf(IsDBNull(.Fields("kwh_total").Value), "0", .Fields("kwh_total").Value)
 
                                 'Inicializando as variáveis 
-                                dblQtd_Uc_B = 0
-                                dblKwh_Total_B = 0
-                                dblQtd_Uc_C = 0
-                                dblKwh_Total_C = 0
+                                dblKva = 0
+                                dblKva_A = 0
+                                dblKva_B = 0
+                                dblKva_C = 0
 
 
                                 ' Zero or null consumption leaves the total and all three phase
                                 ' values at 0, so the UPDATE below still adds the count and kWh.
-                                ' The total uses the same formula as Calcula_kVA, and dblQtd_Uc_B
-                                ' receives that total.
+                                ' The total uses the same formula as Calcula_kVA.
                                 If dblKwh_Total > 0 Then
 
                                     'cálculo da carga instalada
-                                    dblQtd_Uc_B = Math.Round((((dblKwh_Total / 30) / 8) / 0.92), 2)
+                                    dblKva = Math.Round((((dblKwh_Total / 30) / 8) / 0.92), 2)
 
                                     'carga instalada isolada por fase presente 
                                     If InStr(strFases, "A", CompareMethod.Text) > 0 Then
@@ -349,13 +348,13 @@ Public Class frm_Gerencial_Unidade_Transformador
                                         ' length 2, so 6624 / 2 = 3312, then / 30 = 110.4, / 8 =
                                         ' 13.8, / 0.92 = 15.0 kVA. That 15.0 is added to phase A
                                         ' and to phase B.
-                                        dblKwh_Total_B = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
+                                        dblKva_A = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
                                     End If
                                     If InStr(strFases, "B", CompareMethod.Text) > 0 Then
-                                        dblQtd_Uc_C = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
+                                        dblKva_B = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
                                     End If
                                     If InStr(strFases, "C", CompareMethod.Text) > 0 Then
-                                        dblKwh_Total_C = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
+                                        dblKva_C = Math.Round((((dblKwh_Total / Len(strFases.Replace("N", ""))) / 30) / 8) / 0.92, 2)
                                     End If
 
                                 End If
@@ -386,10 +385,10 @@ Public Class frm_Gerencial_Unidade_Transformador
                                 ' joined as they are. kWh and kVA values go through
                                 ' Set_Double_MySql.
                                 strSql = strSql & ", `kwh_" & Format(intPosicao_Array + 1, "00") & "` = `kwh_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKwh_Total)
-                                strSql = strSql & ", `kva_" & Format(intPosicao_Array + 1, "00") & "` = `kva_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblQtd_Uc_B)
-                                strSql = strSql & ", `kva_a_" & Format(intPosicao_Array + 1, "00") & "` = `kva_a_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKwh_Total_B)
-                                strSql = strSql & ", `kva_b_" & Format(intPosicao_Array + 1, "00") & "` = `kva_b_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblQtd_Uc_C)
-                                strSql = strSql & ", `kva_c_" & Format(intPosicao_Array + 1, "00") & "` = `kva_c_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKwh_Total_C)
+                                strSql = strSql & ", `kva_" & Format(intPosicao_Array + 1, "00") & "` = `kva_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKva)
+                                strSql = strSql & ", `kva_a_" & Format(intPosicao_Array + 1, "00") & "` = `kva_a_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKva_A)
+                                strSql = strSql & ", `kva_b_" & Format(intPosicao_Array + 1, "00") & "` = `kva_b_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKva_B)
+                                strSql = strSql & ", `kva_c_" & Format(intPosicao_Array + 1, "00") & "` = `kva_c_" & Format(intPosicao_Array + 1, "00") & "` + " & Falcon_Sup.Clas_Main.Set_Double_MySql(dblKva_C)
                                 strSql = strSql & " WHERE `id_un_transformador` = " & dblId_Un_Transformador
 
                                 ''atualiza a tabela
@@ -564,12 +563,12 @@ Public Class frm_Gerencial_Unidade_Transformador
     ''' Loads one transformer's twelve-month row and draws the power, per-phase, consumption and
     ''' customer charts.
     ''' </summary>
-    Private Sub Monta_Grafico(ByVal p_in_un_transaformador As String)
+    Private Sub Monta_Grafico(ByVal p_in_un_transformador As String)
 
         Dim strSql As String = ""
         Dim rs As New ADODB.Recordset
-        Dim dblQtd_Ucs As Double = 0
-        Dim mestar(11) As Integer
+        Dim dblVl_Potencia_Nominal As Double = 0
+        Dim Anos_Meses(11) As Integer
         Dim Refs(11) As Double
         Dim Qtds(11) As Double
         Dim Kwhs(11) As Double
@@ -579,7 +578,7 @@ Public Class frm_Gerencial_Unidade_Transformador
         Dim Kva_A(11) As Double
         Dim Kva_B(11) As Double
         Dim Kva_C(11) As Double
-        Dim strIn_Un_Transformador_Sql As String = Replace(Replace(p_in_un_transaformador, "\", "\\"), "'", "''")
+        Dim strIn_Un_Transformador_Sql As String = Replace(Replace(p_in_un_transformador, "\", "\\"), "'", "''")
 
 
         'Obtem o tipo de transformador
@@ -660,7 +659,7 @@ Public Class frm_Gerencial_Unidade_Transformador
                                     .AxisY.LabelStyle.Interval = 0
 
                                     'Eixo X
-                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transaformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
+                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
                                     .AxisX.TitleFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                     .AxisX.TitleForeColor = Color.Blue
                                     .AxisX.MajorGrid.LineColor = Color.Gray
@@ -742,7 +741,7 @@ Public Class frm_Gerencial_Unidade_Transformador
                                     .AxisY.LabelStyle.Interval = 0
 
                                     'Eixo X
-                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transaformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
+                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
                                     .AxisX.TitleFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                     .AxisX.TitleForeColor = Color.Blue
                                     .AxisX.MajorGrid.LineColor = Color.Gray
@@ -758,7 +757,7 @@ Public Class frm_Gerencial_Unidade_Transformador
 
                                 'Escolhendo as cores das linhas
                                 'com legenda
-                                For s As Object = 0 To IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1))
+                                For s As Integer = 0 To IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1))
                                     ' The names are taken from chtGrafico_Potencia. All four
                                     ' charts use the designer names Legend1 and ChartArea1.
                                     .Series(s).Legend = Me.chtGrafico_Potencia.Legends(0).Name
@@ -807,7 +806,7 @@ Public Class frm_Gerencial_Unidade_Transformador
                                     .AxisY.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.Dot
 
                                     'Eixo X
-                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transaformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
+                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
                                     .AxisX.TitleFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                     .AxisX.TitleForeColor = Color.Blue
                                     .AxisX.MajorGrid.LineColor = Color.Gray
@@ -855,7 +854,7 @@ Public Class frm_Gerencial_Unidade_Transformador
                                     .AxisY.MajorGrid.LineDashStyle = DataVisualization.Charting.ChartDashStyle.Dot
 
                                     'Eixo X
-                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transaformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
+                                    .AxisX.Title = "Unidade Transformadora: " & p_in_un_transformador & " - " & strDs_Tipo_Transformador & " - " & strDs_Tipo_Local & " - " & "Período"
                                     .AxisX.TitleFont = New Font("Segoe UI", 8, FontStyle.Bold)
                                     .AxisX.TitleForeColor = Color.Blue
                                     .AxisX.MajorGrid.LineColor = Color.Gray
@@ -876,23 +875,22 @@ Public Class frm_Gerencial_Unidade_Transformador
                             End With
 
                             '#Dimensiona as variáveis
-                            dblQtd_Ucs = IIf(IsDBNull(rs.Fields("vl_potencia_nominal").Value), 0, rs.Fields("vl_potencia_nominal").Value)
-                            ' All twelve months come from one row. dblQtd_Ucs receives
-                            ' vl_potencia_nominal and is drawn as a flat reference line across
-                            ' every month.
+                            dblVl_Potencia_Nominal = IIf(IsDBNull(rs.Fields("vl_potencia_nominal").Value), 0, rs.Fields("vl_potencia_nominal").Value)
+                            ' All twelve months come from one row. The nominal power is drawn
+                            ' as a flat reference line across every month.
                             For x As Integer = 1 To 12
-                                mestar(x - 1) = IIf(IsDBNull(rs.Fields("mes_" & Format(x, "00")).Value), 0, rs.Fields("mes_" & Format(x, "00")).Value)
+                                Anos_Meses(x - 1) = IIf(IsDBNull(rs.Fields("mes_" & Format(x, "00")).Value), 0, rs.Fields("mes_" & Format(x, "00")).Value)
                                 Kvas(x - 1) = IIf(IsDBNull(rs.Fields("kva_" & Format(x, "00")).Value), 0, rs.Fields("kva_" & Format(x, "00")).Value)
                                 Kwhs(x - 1) = IIf(IsDBNull(rs.Fields("kwh_" & Format(x, "00")).Value), 0, rs.Fields("kwh_" & Format(x, "00")).Value)
                                 Qtds(x - 1) = IIf(IsDBNull(rs.Fields("qtd_" & Format(x, "00")).Value), 0, rs.Fields("qtd_" & Format(x, "00")).Value)
-                                Refs(x - 1) = dblQtd_Ucs
+                                Refs(x - 1) = dblVl_Potencia_Nominal
                                 ' yyyyMM is turned into an "MM/yyyy" axis label: the last two
                                 ' digits, then the first four.
-                                Mess(x - 1) = Strings.Right(mestar(x - 1), 2) & "/" & Strings.Left(mestar(x - 1), 4)
+                                Mess(x - 1) = Strings.Right(Anos_Meses(x - 1), 2) & "/" & Strings.Left(Anos_Meses(x - 1), 4)
                                 ' The nominal power is split over the phase count: "B" divides by
                                 ' 2, "T" by 3, and anything else by 1. For example, 75 with "T"
                                 ' gives 25 per phase.
-                                Refs_Fase(x - 1) = (dblQtd_Ucs / IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1)))
+                                Refs_Fase(x - 1) = (dblVl_Potencia_Nominal / IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1)))
                                 Kva_A(x - 1) = IIf(IsDBNull(rs.Fields("kva_a_" & Format(x, "00")).Value), 0, rs.Fields("kva_a_" & Format(x, "00")).Value)
                                 Kva_B(x - 1) = IIf(IsDBNull(rs.Fields("kva_b_" & Format(x, "00")).Value), 0, rs.Fields("kva_b_" & Format(x, "00")).Value)
                                 Kva_C(x - 1) = IIf(IsDBNull(rs.Fields("kva_c_" & Format(x, "00")).Value), 0, rs.Fields("kva_c_" & Format(x, "00")).Value)
@@ -925,7 +923,7 @@ Public Class frm_Gerencial_Unidade_Transformador
                                     .Series(3).Points.DataBindXY(Mess, Kva_C)
                                 End If
 
-                                For s As Object = 0 To IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1))
+                                For s As Integer = 0 To IIf(strSg_Tipo_Transformador = "B", 2, IIf(strSg_Tipo_Transformador = "T", 3, 1))
                                     .Series(s).IsValueShownAsLabel = True
                                     .Series(s).Font = New Font("Segoe UI", 8, System.Drawing.FontStyle.Regular)
                                 Next
