@@ -1192,7 +1192,7 @@ Public Class Frm_Gerencial_Fisico
     '''<summary>
     ''' Faz a chamada para a exibição do menu de filtros para as entidades relacionadas
     ''' </summary>
-    Private Sub DataGrigView_Cms_Filtros_MouseClick(sender As Object, e As MouseEventArgs) Handles Dwg_Ramal_Ligacao.MouseClick,
+    Private Sub DataGridView_Cms_Filtros_MouseClick(sender As Object, e As MouseEventArgs) Handles Dwg_Ramal_Ligacao.MouseClick,
                                                                                                   Dwg_Eq_Compensador_Reativo.Click,
                                                                                                   Dwg_Eq_Regulador.Click,
                                                                                                   Dwg_Eq_Medidor.MouseClick,

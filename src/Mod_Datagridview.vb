@@ -11,14 +11,14 @@ Public Module Mod_Datagridview
     ''' <summary>
     ''' Inicializa um DataGridView e passa alguns valores
     ''' </summary>
-    ''' <param name="DataGrigView_Owner">DataGridView que será inicializado</param>
+    ''' <param name="DataGridView_Owner">DataGridView que será inicializado</param>
     ''' <param name="Columns_Name">Coleção que será utilizada para criar as colunas(Name)</param>
     ''' <param name="Columns_Friend">Coleção que será utilizada para criar as colunas(Texto Amigável)</param>
-    ''' <param name="Aligment">Coleção que será utilizada para criar as colunas(Alinhamento)</param>
+    ''' <param name="Alignment">Coleção que será utilizada para criar as colunas(Alinhamento)</param>
     ''' <remarks></remarks>
-    Public Sub Initialize_DataGridView(ByRef DataGrigView_Owner As DataGridView, ByVal Columns_Name() As String, ByVal Columns_Friend() As String, ByVal Aligment() As String, ByVal Dynamic(,) As String)
+    Public Sub Initialize_DataGridView(ByRef DataGridView_Owner As DataGridView, ByVal Columns_Name() As String, ByVal Columns_Friend() As String, ByVal Alignment() As String, ByVal Dynamic(,) As String)
 
-        With DataGrigView_Owner
+        With DataGridView_Owner
 
             ' DataSource is cleared first because Rows.Clear throws while the grid is data-bound.
             .SuspendLayout()
@@ -30,7 +30,7 @@ Public Module Mod_Datagridview
 
         End With
 
-        Add_Cols_DataGridView_Custom(DataGrigView_Owner, Columns_Name, Columns_Friend, Aligment, Dynamic)
+        Add_Cols_DataGridView_Custom(DataGridView_Owner, Columns_Name, Columns_Friend, Alignment, Dynamic)
 
     End Sub
 
@@ -45,29 +45,29 @@ Public Module Mod_Datagridview
     ''' <summary>
     ''' Adiciona colunas ao controle DataGridView dinamicamente
     ''' </summary>
-    ''' <param name="DataGrigView_Owner">Controle que receberá as colunas</param>
+    ''' <param name="DataGridView_Owner">Controle que receberá as colunas</param>
     ''' <param name="Columns_Name">Coleção que será utilizada para criar as colunas(Name)</param>
     ''' <param name="Columns_Friend">Coleção que será utilizada para criar as colunas(Texto Amigável)</param>
-    ''' <param name="Aligment">Coleção que será utilizada para criar as colunas(Alinhamento)</param>
+    ''' <param name="Alignment">Coleção que será utilizada para criar as colunas(Alinhamento)</param>
     ''' <remarks></remarks>
-    Private Sub Add_Cols_DataGridView_Custom(ByRef DataGrigView_Owner As DataGridView, ByVal Columns_Name() As String, ByVal Columns_Friend() As String, ByVal Aligment() As String, ByVal Dynamic(,) As String)
+    Private Sub Add_Cols_DataGridView_Custom(ByRef DataGridView_Owner As DataGridView, ByVal Columns_Name() As String, ByVal Columns_Friend() As String, ByVal Alignment() As String, ByVal Dynamic(,) As String)
 
-        With DataGrigView_Owner.Columns
+        With DataGridView_Owner.Columns
 
-            ' Columns_Friend and Aligment are read at the same index, so they need at least as
+            ' Columns_Friend and Alignment are read at the same index, so they need at least as
             ' many items as Columns_Name.
             For i As Integer = Columns_Name.GetLowerBound(0) To Columns_Name.GetUpperBound(0)
                 ' A name containing "id_dynamic", in any case, is not added itself. All Dynamic
                 ' columns are inserted at that position instead, once for each such name.
                 If Columns_Name(i).ToLower.Contains("id_dynamic") Then
-                    Add_Cols_Dynamic(DataGrigView_Owner, Dynamic)
+                    Add_Cols_Dynamic(DataGridView_Owner, Dynamic)
                 Else
                     .Add(Columns_Name(i), Columns_Friend(i))
                     .Item(.Count - 1).Resizable = DataGridViewTriState.True
                     .Item(.Count - 1).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
                     ' "E" aligns left, "D" aligns right, and anything else is centred. Case is
                     ' ignored.
-                    .Item(.Count - 1).DefaultCellStyle.Alignment = IIf(Aligment(i).ToUpper = "E", DataGridViewContentAlignment.MiddleLeft, IIf(Aligment(i).ToUpper = "D", DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleCenter))
+                    .Item(.Count - 1).DefaultCellStyle.Alignment = IIf(Alignment(i).ToUpper = "E", DataGridViewContentAlignment.MiddleLeft, IIf(Alignment(i).ToUpper = "D", DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.MiddleCenter))
                     .Item(.Count - 1).ReadOnly = True
                     .Item(.Count - 1).SortMode = DataGridViewColumnSortMode.NotSortable
                 End If
@@ -117,17 +117,17 @@ Public Module Mod_Datagridview
     ''' <summary>
     ''' Inclui as linhas em um DataGridView
     ''' </summary>
-    ''' <param name="DataGrigView_Owner">Controle onde será inserida as linhas</param>
+    ''' <param name="DataGridView_Owner">Controle onde será inserida as linhas</param>
     ''' <param name="Rows_Values">Coleção que contém os valores a serem preenchidos</param>
     ''' <param name="Cols_Group">Cria quantas colunas(Ex.: Id e Nome "2") será necessário para agrupar os valores</param>
     ''' <param name="Col_Sum">Coluna de valores a serem somados</param>
     ''' <remarks></remarks>
-    Public Sub Add_Rows_DataGridView_Custom(ByRef DataGrigView_Owner As DataGridView, ByVal Rows_Values() As String,
+    Public Sub Add_Rows_DataGridView_Custom(ByRef DataGridView_Owner As DataGridView, ByVal Rows_Values() As String,
                                             ByVal Cols_Group() As String, ByVal Col_Sum As String, ByVal Value_Format As String, ByVal Divider As Integer, ByVal New_Row As Boolean)
 
-        Dim FollowingIsOK As Integer = 0
+        Dim Last_Col_Group As Integer = 0
 
-        With DataGrigView_Owner.Rows
+        With DataGridView_Owner.Rows
 
             ' Only the length of Cols_Group matters. With two entries, Rows_Values(0) and (1) fill
             ' cells 0 and 1, Rows_Values(2) names the dynamic column, and Rows_Values(3) is its
@@ -145,15 +145,15 @@ Public Module Mod_Datagridview
                     End If
                 End If
 
-                FollowingIsOK = i
+                Last_Col_Group = i
             Next
 
             ' A non-numeric value counts as 0, and a Divider of zero or less counts as 1. For
             ' example, "300" with Divider 100 and format "0.00" gives "3.00".
-            .Item(.Count - 1).Cells("id_" & Rows_Values(FollowingIsOK + 1)).Value = Format(CDbl(IIf(IsNumeric(Rows_Values(FollowingIsOK + 2)), Rows_Values(FollowingIsOK + 2), 0) / IIf(Divider > 0, Divider, 1)), Value_Format)
+            .Item(.Count - 1).Cells("id_" & Rows_Values(Last_Col_Group + 1)).Value = Format(CDbl(IIf(IsNumeric(Rows_Values(Last_Col_Group + 2)), Rows_Values(Last_Col_Group + 2), 0) / IIf(Divider > 0, Divider, 1)), Value_Format)
             ' The total adds the formatted cell text, so rounding from Value_Format carries into
             ' it: "1.50" plus "3.00" gives "4.50". An empty or non-numeric total starts at 0.
-            .Item(.Count - 1).Cells(Col_Sum).Value = Format((CDbl(IIf(IsNumeric(.Item(.Count - 1).Cells(Col_Sum).Value), .Item(.Count - 1).Cells(Col_Sum).Value, 0)) + CDbl(IIf(IsNumeric(.Item(.Count - 1).Cells("id_" & Rows_Values(FollowingIsOK + 1)).Value), .Item(.Count - 1).Cells("id_" & Rows_Values(FollowingIsOK + 1)).Value, 0))), Value_Format)
+            .Item(.Count - 1).Cells(Col_Sum).Value = Format((CDbl(IIf(IsNumeric(.Item(.Count - 1).Cells(Col_Sum).Value), .Item(.Count - 1).Cells(Col_Sum).Value, 0)) + CDbl(IIf(IsNumeric(.Item(.Count - 1).Cells("id_" & Rows_Values(Last_Col_Group + 1)).Value), .Item(.Count - 1).Cells("id_" & Rows_Values(Last_Col_Group + 1)).Value, 0))), Value_Format)
 
         End With
 

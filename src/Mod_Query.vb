@@ -21,36 +21,36 @@ Public Module Mod_Query
 
 #Region "Séção para processamento dos conjuntos de dados"
 
-    Public Sub Process_Managerial(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
+    Public Sub Process_Managerial(ByRef DataGridView_Owner() As DataGridView, ByVal Criterion As String)
 
-        Select Case Falcon_Sup.Mod_Head.Normalize_Table_Name(DataGrigView_Owner(0).Name).ToLower()
+        Select Case Falcon_Sup.Mod_Head.Normalize_Table_Name(DataGridView_Owner(0).Name).ToLower()
             Case Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Media_Tensao.ToLower().Replace("`", "")
-                Process_Managerial_Segment_Medium_Voltage(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Segment_Medium_Voltage(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Segmento_Baixa_Tensao.ToLower().Replace("`", "")
-                Process_Managerial_Segment_Lower_Voltage(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Segment_Low_Voltage(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Eq_Transformador.ToLower().Replace("`", "")
-                Process_Managerial_Eq_Transformer(DataGrigView_Owner, Criterion)
+                Process_Managerial_Eq_Transformer(DataGridView_Owner, Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Un_Consumidor.ToLower().Replace("`", "")
-                Process_Managerial_Un_Consumer(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Un_Consumer(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Ramal_Ligacao.ToLower().Replace("`", "")
-                Process_Managerial_Call_Extension(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Service_Connection(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Eq_Medidor.ToLower().Replace("`", "")
-                Process_Managerial_Eq_Meterage(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Eq_Meter(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Eq_Compensador_Reativo.ToLower().Replace("`", "")
-                Process_Managerial_Eq_Reactive_Compensator(DataGrigView_Owner, Criterion)
+                Process_Managerial_Eq_Reactive_Compensator(DataGridView_Owner, Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Eq_Regulador.ToLower().Replace("`", "")
-                Process_Managerial_Eq_Regulator(DataGrigView_Owner, Criterion)
+                Process_Managerial_Eq_Regulator(DataGridView_Owner, Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Eq_Seccionador.ToLower().Replace("`", "")
-                Process_Managerial_Eq_Disconnector(DataGrigView_Owner, Criterion)
+                Process_Managerial_Eq_Disconnector(DataGridView_Owner, Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Ponto_Iluminacao.ToLower().Replace("`", "")
-                Process_Managerial_Lighting_Point(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Lighting_Point(DataGridView_Owner(0), Criterion)
             Case Falcon_Dic.Clas_Objetos.CO_Table_Ponto_Notavel.ToLower().Replace("`", "")
-                Process_Managerial_Notable_Point(DataGrigView_Owner(0), Criterion)
+                Process_Managerial_Notable_Point(DataGridView_Owner(0), Criterion)
         End Select
 
     End Sub
 
-    Private Sub Process_Managerial_Segment_Medium_Voltage(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Segment_Medium_Voltage(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
 
         Dim pId_Owner As Double = 0
         Dim pDsc_Owner As String = String.Empty
@@ -106,7 +106,7 @@ Public Module Mod_Query
                                     Prior_pID_Region = pID_Region
                                 End If
 
-                                Call Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                Call Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                   New String() {pDsc_Owner, pDsc_Conductors, pDsc_Region, pId_Feeder, pQt_Length},
                                                                   New String() {"ds_proprietario", "ds_condutor_formacao", "ds_regiao"},
                                                                   "vl_total",
@@ -135,7 +135,7 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Segment_Lower_Voltage(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Segment_Low_Voltage(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
 
         Dim pId_Owner As Double = 0
         Dim pDsc_Owner As String = String.Empty
@@ -191,7 +191,7 @@ Public Module Mod_Query
                                     Prior_pID_Region = pID_Region
                                 End If
 
-                                Call Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                Call Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                   New String() {pDsc_Owner, pDsc_Conductors, pDsc_Region, pId_Feeder, pQt_Length},
                                                                   New String() {"ds_proprietario", "ds_condutor_formacao", "ds_regiao"},
                                                                   "vl_total",
@@ -220,7 +220,7 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Eq_Transformer(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Eq_Transformer(ByRef DataGridView_Owner() As DataGridView, ByVal Criterion As String)
 
         Dim pId_Owner As Double = 0
         Dim pDsc_Owner As String = String.Empty
@@ -276,8 +276,8 @@ Public Module Mod_Query
                                     Prior_pID_Transformer_Type = pID_Transformer_Type
                                     Prior_pID_Region = pID_Region
                                 End If
-                                If (DataGrigView_Owner(0).Name.ToLower().Contains("_potencia")) Then
-                                    Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner(0),
+                                If (DataGridView_Owner(0).Name.ToLower().Contains("_potencia")) Then
+                                    Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGridView_Owner(0),
                                                                                        New String() {pDsc_Owner, pDsc_Transformer_Type, pDsc_Region, pId_Feeder, pVl_Nominal},
                                                                                        New String() {"ds_proprietario", "ds_tipo_transformador", "ds_regiao"},
                                                                                       "vl_total",
@@ -285,8 +285,8 @@ Public Module Mod_Query
                                                                                      1, pResetContagem)
                                 End If
 
-                                If (DataGrigView_Owner(1).Name.ToLower().Contains("_quantidade")) Then
-                                    Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner(1),
+                                If (DataGridView_Owner(1).Name.ToLower().Contains("_quantidade")) Then
+                                    Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGridView_Owner(1),
                                                                                       New String() {pDsc_Owner, pDsc_Transformer_Type, pDsc_Region, pId_Feeder, pCt_Total},
                                                                                       New String() {"ds_proprietario", "ds_tipo_transformador", "ds_regiao"},
                                                                                       "qt_total",
@@ -315,7 +315,7 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Un_Consumer(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Un_Consumer(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
 
         Dim pID_Class As Double = 0
         Dim pSg_Class As String = String.Empty
@@ -370,7 +370,7 @@ Public Module Mod_Query
                                     Prior_pID_Region = pID_Region
                                 End If
 
-                                Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                                    New String() {pSg_Class, pSg_Voltage_Group, pDsc_Region, pId_Feeder, pCt_Total},
                                                                                    New String() {"sg_tipo_classe", "sg_tipo_grupo_tensao", "ds_regiao"},
                                                                                   "qt_total",
@@ -398,7 +398,7 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Call_Extension(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Service_Connection(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
 
         Dim pId_Owner As Double = 0
         Dim pDsc_Owner As String = String.Empty
@@ -454,7 +454,7 @@ Public Module Mod_Query
                                     Prior_ID_Region = pID_Region
                                 End If
 
-                                Call Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                Call Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                   New String() {pDsc_Owner, pDsc_Conductors, pDsc_Region, pId_Feeder, pQt_Length},
                                                                   New String() {"ds_proprietario", "ds_condutor_formacao", "ds_regiao"},
                                                                   "vl_total",
@@ -483,7 +483,7 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Eq_Meterage(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Eq_Meter(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
 
         Dim pID_Type As Double = 0
         Dim pDsc_Type As String = String.Empty
@@ -538,7 +538,7 @@ Public Module Mod_Query
                                     Prior_pID_Region = pID_Region
                                 End If
 
-                                Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                                Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                                    New String() {pDsc_Type, pSg_Phases_Poles, pDsc_Region, pId_Feeder, pCt_Total},
                                                                                    New String() {"ds_tipo_eq_medidor", "sg_tipo_fases_polos", "ds_regiao"},
                                                                                   "qt_total",
@@ -566,33 +566,33 @@ Public Module Mod_Query
 
     End Sub
 
-    Private Sub Process_Managerial_Eq_Reactive_Compensator(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Eq_Reactive_Compensator(ByRef DataGridView_Owner() As DataGridView, ByVal Criterion As String)
 
-        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_compensador_reativo", "tipo_eq_compensador_reativo", Criterion)
-
-    End Sub
-
-    Private Sub Process_Managerial_Eq_Regulator(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
-
-        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_regulador", "tipo_eq_regulador", Criterion)
+        Process_Managerial_Owner_Type(DataGridView_Owner(0), "vw_eq_compensador_reativo", "tipo_eq_compensador_reativo", Criterion)
 
     End Sub
 
-    Private Sub Process_Managerial_Eq_Disconnector(ByRef DataGrigView_Owner() As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Eq_Regulator(ByRef DataGridView_Owner() As DataGridView, ByVal Criterion As String)
 
-        Process_Managerial_Owner_Type(DataGrigView_Owner(0), "vw_eq_seccionador", "tipo_eq_seccionador", Criterion)
-
-    End Sub
-
-    Private Sub Process_Managerial_Lighting_Point(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
-
-        Process_Managerial_Owner_Type(DataGrigView_Owner, "vw_ponto_iluminacao", "tipo_lampada", Criterion)
+        Process_Managerial_Owner_Type(DataGridView_Owner(0), "vw_eq_regulador", "tipo_eq_regulador", Criterion)
 
     End Sub
 
-    Private Sub Process_Managerial_Notable_Point(ByRef DataGrigView_Owner As DataGridView, ByVal Criterion As String)
+    Private Sub Process_Managerial_Eq_Disconnector(ByRef DataGridView_Owner() As DataGridView, ByVal Criterion As String)
 
-        Process_Managerial_Owner_Type(DataGrigView_Owner, "vw_ponto_notavel", "tipo_ponto_notavel", Criterion)
+        Process_Managerial_Owner_Type(DataGridView_Owner(0), "vw_eq_seccionador", "tipo_eq_seccionador", Criterion)
+
+    End Sub
+
+    Private Sub Process_Managerial_Lighting_Point(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
+
+        Process_Managerial_Owner_Type(DataGridView_Owner, "vw_ponto_iluminacao", "tipo_lampada", Criterion)
+
+    End Sub
+
+    Private Sub Process_Managerial_Notable_Point(ByRef DataGridView_Owner As DataGridView, ByVal Criterion As String)
+
+        Process_Managerial_Owner_Type(DataGridView_Owner, "vw_ponto_notavel", "tipo_ponto_notavel", Criterion)
 
     End Sub
 
@@ -602,7 +602,7 @@ Public Module Mod_Query
     ''' </summary>
     ''' <param name="View">Visão dos registros</param>
     ''' <param name="Type_Table">Tabela do tipo, cujas colunas `id_` e `ds_` a visão traz</param>
-    Private Sub Process_Managerial_Owner_Type(ByRef DataGrigView_Owner As DataGridView, ByVal View As String, ByVal Type_Table As String, ByVal Criterion As String)
+    Private Sub Process_Managerial_Owner_Type(ByRef DataGridView_Owner As DataGridView, ByVal View As String, ByVal Type_Table As String, ByVal Criterion As String)
 
         Dim pId_Owner As Double = 0
         Dim pDsc_Owner As String = String.Empty
@@ -645,7 +645,7 @@ Public Module Mod_Query
                             Prior_pID_Type = pID_Type
                             Prior_pID_Region = pID_Region
 
-                            Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGrigView_Owner,
+                            Call Mod_Datagridview.Add_Rows_DataGridView_Custom(DataGridView_Owner,
                                                                                New String() {pDsc_Owner, pDsc_Type, pDsc_Region, pId_Feeder, pCt_Total},
                                                                                New String() {"ds_proprietario", "ds_tipo", "ds_regiao"},
                                                                                "qt_total",
