@@ -42,7 +42,7 @@ Partial Class Frm_Gerencial_Fisico
         Me.Tcl_Dados_Tpg_Segmento_Baixa_Tensao = New System.Windows.Forms.TabPage()
         Me.Dwg_Segmento_Baixa_Tensao = New System.Windows.Forms.DataGridView()
         Me.Tcl_Dados_Tpg_Eq_Transformador = New System.Windows.Forms.TabPage()
-        Me.Tlp_Eq_Transformaador = New System.Windows.Forms.TableLayoutPanel()
+        Me.Tlp_Eq_Transformador = New System.Windows.Forms.TableLayoutPanel()
         Me.Dwg_Eq_Transformador_Potencia = New System.Windows.Forms.DataGridView()
         Me.Dwg_Eq_Transformador_Quantidade = New System.Windows.Forms.DataGridView()
         Me.Tcl_Dados_Tpg_Un_Consumidor = New System.Windows.Forms.TabPage()
@@ -85,7 +85,7 @@ Partial Class Frm_Gerencial_Fisico
         Me.Tcl_Dados_Tpg_Segmento_Baixa_Tensao.SuspendLayout()
         CType(Me.Dwg_Segmento_Baixa_Tensao, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Tcl_Dados_Tpg_Eq_Transformador.SuspendLayout()
-        Me.Tlp_Eq_Transformaador.SuspendLayout()
+        Me.Tlp_Eq_Transformador.SuspendLayout()
         CType(Me.Dwg_Eq_Transformador_Potencia, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Dwg_Eq_Transformador_Quantidade, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Tcl_Dados_Tpg_Un_Consumidor.SuspendLayout()
@@ -311,7 +311,7 @@ Partial Class Frm_Gerencial_Fisico
         'Tcl_Dados_Tpg_Eq_Transformador
         '
         Me.Tcl_Dados_Tpg_Eq_Transformador.BackColor = System.Drawing.SystemColors.Control
-        Me.Tcl_Dados_Tpg_Eq_Transformador.Controls.Add(Me.Tlp_Eq_Transformaador)
+        Me.Tcl_Dados_Tpg_Eq_Transformador.Controls.Add(Me.Tlp_Eq_Transformador)
         Me.Tcl_Dados_Tpg_Eq_Transformador.Location = New System.Drawing.Point(4, 24)
         Me.Tcl_Dados_Tpg_Eq_Transformador.Name = "Tcl_Dados_Tpg_Eq_Transformador"
         Me.Tcl_Dados_Tpg_Eq_Transformador.Padding = New System.Windows.Forms.Padding(3)
@@ -319,21 +319,21 @@ Partial Class Frm_Gerencial_Fisico
         Me.Tcl_Dados_Tpg_Eq_Transformador.TabIndex = 2
         Me.Tcl_Dados_Tpg_Eq_Transformador.Text = "Transforrmador"
         '
-        'Tlp_Eq_Transformaador
+        'Tlp_Eq_Transformador
         '
-        Me.Tlp_Eq_Transformaador.ColumnCount = 1
-        Me.Tlp_Eq_Transformaador.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.Tlp_Eq_Transformaador.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        Me.Tlp_Eq_Transformaador.Controls.Add(Me.Dwg_Eq_Transformador_Potencia, 0, 0)
-        Me.Tlp_Eq_Transformaador.Controls.Add(Me.Dwg_Eq_Transformador_Quantidade, 0, 1)
-        Me.Tlp_Eq_Transformaador.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.Tlp_Eq_Transformaador.Location = New System.Drawing.Point(3, 3)
-        Me.Tlp_Eq_Transformaador.Name = "Tlp_Eq_Transformaador"
-        Me.Tlp_Eq_Transformaador.RowCount = 2
-        Me.Tlp_Eq_Transformaador.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.Tlp_Eq_Transformaador.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.Tlp_Eq_Transformaador.Size = New System.Drawing.Size(947, 364)
-        Me.Tlp_Eq_Transformaador.TabIndex = 0
+        Me.Tlp_Eq_Transformador.ColumnCount = 1
+        Me.Tlp_Eq_Transformador.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.Tlp_Eq_Transformador.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        Me.Tlp_Eq_Transformador.Controls.Add(Me.Dwg_Eq_Transformador_Potencia, 0, 0)
+        Me.Tlp_Eq_Transformador.Controls.Add(Me.Dwg_Eq_Transformador_Quantidade, 0, 1)
+        Me.Tlp_Eq_Transformador.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Tlp_Eq_Transformador.Location = New System.Drawing.Point(3, 3)
+        Me.Tlp_Eq_Transformador.Name = "Tlp_Eq_Transformador"
+        Me.Tlp_Eq_Transformador.RowCount = 2
+        Me.Tlp_Eq_Transformador.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.Tlp_Eq_Transformador.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.Tlp_Eq_Transformador.Size = New System.Drawing.Size(947, 364)
+        Me.Tlp_Eq_Transformador.TabIndex = 0
         '
         'Dwg_Eq_Transformador_Potencia
         '
@@ -857,7 +857,7 @@ Partial Class Frm_Gerencial_Fisico
         Me.Tcl_Dados_Tpg_Segmento_Baixa_Tensao.ResumeLayout(False)
         CType(Me.Dwg_Segmento_Baixa_Tensao, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Tcl_Dados_Tpg_Eq_Transformador.ResumeLayout(False)
-        Me.Tlp_Eq_Transformaador.ResumeLayout(False)
+        Me.Tlp_Eq_Transformador.ResumeLayout(False)
         CType(Me.Dwg_Eq_Transformador_Potencia, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Dwg_Eq_Transformador_Quantidade, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Tcl_Dados_Tpg_Un_Consumidor.ResumeLayout(False)
@@ -910,7 +910,7 @@ Partial Class Frm_Gerencial_Fisico
     Friend WithEvents Dwg_Segmento_Media_Tensao As DataGridView
     Friend WithEvents Dwg_Eq_Transformador_Potencia As DataGridView
     Friend WithEvents Dwg_Eq_Transformador_Quantidade As DataGridView
-    Friend WithEvents Tlp_Eq_Transformaador As TableLayoutPanel
+    Friend WithEvents Tlp_Eq_Transformador As TableLayoutPanel
     Friend WithEvents Cms_Filtros As ContextMenuStrip
     Friend WithEvents Tsp_Barra_Opcoes_Tsb_Filtro_Limpar As ToolStripButton
     Friend WithEvents Dwg_Ramal_Ligacao As DataGridView

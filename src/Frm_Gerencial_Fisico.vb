@@ -534,12 +534,6 @@ Public Class Frm_Gerencial_Fisico
         '-> Exibe o formulário de aguarde...
         Frm_Aguarde_local.Show(Me)
 
-        '-> Nome do arquivo
-        Dim str_File_Name As String = String.Empty
-
-        For Each tab As TabPage In Tcl_Dados.TabPages
-        Next
-
         '-> Monta o período de cada aba com as datas escolhidas
         Set_Period()
 
@@ -1045,16 +1039,12 @@ Public Class Frm_Gerencial_Fisico
                                                         "BETWEEN '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Inicio.Value.Date &
                                                                                        " 00:00:00"),
-                                                                                 IIf(Str_Data_Type = "datetime",
-                                                                                     True,
-                                                                                     False)) &
+                                                                                 Str_Data_Type = "datetime") &
                                                         "' " &
                                                         "AND '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
                                                                                        " 23:59:59"),
-                                                                                 IIf(Str_Data_Type = "datetime",
-                                                                                     True,
-                                                                                     False)) &
+                                                                                 Str_Data_Type = "datetime") &
                                                         "') "
                 Else
 
@@ -1089,16 +1079,12 @@ Public Class Frm_Gerencial_Fisico
                                                         "BETWEEN '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Inicio.Value.Date &
                                                                                        " 00:00:00"),
-                                                                                 IIf(Str_Data_Type = "datetime",
-                                                                                     True,
-                                                                                     False)) &
+                                                                                 Str_Data_Type = "datetime") &
                                                         "' " &
                                                         "AND '" &
                                                         Clas_Main.Set_Date_MySql(CDate(Dtp_Dt_Termino.Value.Date &
                                                                                        " 23:59:59"),
-                                                                                 IIf(Str_Data_Type = "datetime",
-                                                                                     True,
-                                                                                     False)) &
+                                                                                 Str_Data_Type = "datetime") &
                                                         "') "
                 Else
 
@@ -1224,7 +1210,7 @@ Public Class Frm_Gerencial_Fisico
         Dim Tsmi_New As New ToolStripMenuItem()
         ' Str_Text and Tsmi_New are reassigned for every table in the loop below.
         Dim Str_Text As String = String.Empty
-        ' Holds Nothing until Define_Tables_Cms_Tmsi_DataGridView returns.
+        ' Holds Nothing until Define_Tables_Cms_Tsmi_DataGridView returns.
         Dim Arr_Tables() As String = Nothing
 
         With Cms_Filtros
@@ -1241,7 +1227,7 @@ Public Class Frm_Gerencial_Fisico
             .ResumeLayout()
 
             '-> Determina que tabelas serão inseridas no menu------------------------------------------------
-            Arr_Tables = Define_Tables_Cms_Tmsi_DataGridView(DataGridView_Owner)
+            Arr_Tables = Define_Tables_Cms_Tsmi_DataGridView(DataGridView_Owner)
 
             '-> Cria os menus------------------------------------------------------------------------------
             For Each Tab_Insert In Arr_Tables
@@ -1277,10 +1263,10 @@ Public Class Frm_Gerencial_Fisico
     '''<summary>
     ''' Determina as tabelas que serão inseridas como item do menu
     '''</summary>
-    Private Function Define_Tables_Cms_Tmsi_DataGridView(ByVal DataGridView_Owner As DataGridView) As String()
+    Private Function Define_Tables_Cms_Tsmi_DataGridView(ByVal DataGridView_Owner As DataGridView) As String()
 
         ' Stays Nothing when the grid name matches none of the tables below.
-        Define_Tables_Cms_Tmsi_DataGridView = Nothing
+        Define_Tables_Cms_Tsmi_DataGridView = Nothing
 
         ' The grid name is reduced to its table name. For example, "Dwg_Eq_Transformador_Potencia"
         ' becomes "eq_transformador_potencia" and then "eq_transformador". Each grid must
@@ -1293,7 +1279,7 @@ Public Class Frm_Gerencial_Fisico
 
                 ' New String(3) sets an upper bound of 3, so it holds four items; each size below
                 ' is one less than its item count.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(3) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(3) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Situacao_Segmento_Media_Tensao}
@@ -1301,7 +1287,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Segmento_Baixa_Tensao.Replace("`", "").ToLower
 
                 ' Same lookup tables as medium voltage, except for the status table.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(3) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(3) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Situacao_Segmento_Baixa_Tensao}
@@ -1311,7 +1297,7 @@ Public Class Frm_Gerencial_Fisico
 
                 ' Transformer grids add the type and position tables to the common owner, region
                 ' and feeder list.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Tipo_Transformador,
@@ -1321,7 +1307,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Un_Consumidor.Replace("`", "").ToLower
 
                 ' Consumers have no owner table; class and voltage group come first.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Tipo_Classe,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Tipo_Classe,
                                                                           CO_Table_Tipo_Grupo_Tensao,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
@@ -1332,7 +1318,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Eq_Medidor.Replace("`", "").ToLower
 
                 ' Meters list type and poles, but no owner or position table.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(4) {CO_Table_Tipo_Eq_Medidor,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(4) {CO_Table_Tipo_Eq_Medidor,
                                                                           CO_Table_Tipo_Fases_Polos,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
@@ -1341,7 +1327,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Ramal_Ligacao.Replace("`", "").ToLower
 
                 ' Service connections add the conductor formation table.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(4) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(4) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Condutor_Formacao,
@@ -1352,7 +1338,7 @@ Public Class Frm_Gerencial_Fisico
 
                 ' Notable points have no feeder table; structure type and point type take its
                 ' place.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(4) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(4) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Estrutura_Tipo,
                                                                           CO_Table_Tipo_Ponto_Notavel,
@@ -1362,7 +1348,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Eq_Seccionador.Replace("`", "").ToLower
 
                 ' Same pattern as transformers: owner, region, feeder, type, status, position.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Tipo_Eq_Seccionador,
@@ -1372,7 +1358,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Eq_Regulador.Replace("`", "").ToLower
 
                 ' Same pattern as transformers, with the regulator tables.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Tipo_Eq_Regulador,
@@ -1382,7 +1368,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Eq_Compensador_Reativo.Replace("`", "").ToLower
 
                 ' Same pattern as transformers, with the reactive compensator tables.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Tipo_Eq_Compensador_Reativo,
@@ -1392,7 +1378,7 @@ Public Class Frm_Gerencial_Fisico
             Case CO_Table_Ponto_Iluminacao.Replace("`", "").ToLower
 
                 ' Public lighting uses the lamp type table in place of an equipment type.
-                Define_Tables_Cms_Tmsi_DataGridView = New String(5) {CO_Table_Proprietario,
+                Define_Tables_Cms_Tsmi_DataGridView = New String(5) {CO_Table_Proprietario,
                                                                           CO_Table_Regiao,
                                                                           CO_Table_Alimentador,
                                                                           CO_Table_Tipo_Lampada,
