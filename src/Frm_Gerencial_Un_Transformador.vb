@@ -81,8 +81,8 @@ Public Class Frm_Gerencial_Un_Transformador
             .Id = 1
             .Criterion_Owner = lostr_Filtro
         End With
-        Dim lofrm_Lista_Circuito As New Falcon_Cad.Frm_Lista_Un_Transformador(loForms)
-        lofrm_Lista_Circuito.Show(Me)
+        Dim lofrm_Lista_Un_Transformador As New Falcon_Cad.Frm_Lista_Un_Transformador(loForms)
+        lofrm_Lista_Un_Transformador.Show(Me)
 
     End Sub
 

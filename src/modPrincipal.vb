@@ -65,12 +65,12 @@ Module modPrincipal
     ''' Utilizado para acionar a barra de progresso do aplicativo
     ''' </summary>
     ''' <param name="pgbBarraProgresso">Barra de Progresso que vai ser acionada</param>
-    ''' <param name="Percentural">Label de Porcentagem(null - opcional)</param>
+    ''' <param name="Percentual">Label de Porcentagem(null - opcional)</param>
     ''' <param name="Informativo">Label Informativões(null - opcional)</param>
     ''' <param name="Tipo">Corresponde ao tipo(0 - Inicialização/1 - Acionar)</param>
     ''' <param name="Registros">Corresponde a quantidade de registros que vai ser acionada a barra(0 - padrão)</param>
     ''' <remarks></remarks>
-    Public Sub BarraProgresso(ByRef pgbBarraProgresso As ToolStripProgressBar, Optional ByRef Percentural As ToolStripStatusLabel = Nothing,
+    Public Sub BarraProgresso(ByRef pgbBarraProgresso As ToolStripProgressBar, Optional ByRef Percentual As ToolStripStatusLabel = Nothing,
                               Optional ByRef Informativo As ToolStripStatusLabel = Nothing, Optional ByVal Tipo As Integer = 0, Optional ByVal Registros As Double = 0)
 
         ' Tipo 0 resets the bar to the range 0 to Registros. Any other Tipo advances one step and
@@ -87,8 +87,8 @@ Module modPrincipal
                 .Step = 1
                 .Style = ProgressBarStyle.Continuous
 
-                If Percentural IsNot Nothing Then
-                    With Percentural
+                If Percentual IsNot Nothing Then
+                    With Percentual
 
                         .Text = "0%"
                         .Owner.Refresh()
@@ -100,11 +100,11 @@ Module modPrincipal
                 .ProgressBar.PerformStep()
                 .ProgressBar.Update()
 
-                If Percentural IsNot Nothing Then
+                If Percentual IsNot Nothing Then
                     ' The percentage is truncated, not rounded: value 3 of maximum 8 gives 37.5,
                     ' shown as "37%".
-                    Percentural.Text = Format(((Fix(((.ProgressBar.Value) * 100) / .ProgressBar.Maximum))), "###0") & "%"
-                    Percentural.Owner.Refresh()
+                    Percentual.Text = Format(((Fix(((.ProgressBar.Value) * 100) / .ProgressBar.Maximum))), "###0") & "%"
+                    Percentual.Owner.Refresh()
                 End If
 
                 If Informativo IsNot Nothing Then
